@@ -49,7 +49,7 @@ Public Class Form1
                 Dim ref As String = "<a href='" + drep.Replace(dst, sb) + "'" + TextBox_a_agv.Text + "><img src='" + drep.Replace(dst, ss) + "'" + TextBox_img_agv.Text + " /></a>"
 
                 If CheckBox_to1600.Checked Then
-                    ref = ref + "<br /><a href='#' onclick=""window.open('" + drep.Replace("/s72", "") + "','','height=1000,width=1600,scrollbars=yes,status=yes'); return false;"" >" + linkText.Text + "</a></p><p>"
+                    ref = ref + "<br /><a href='#' onclick=""window.open('" + drep.Replace("/" + dst, "") + "','','height=1000,width=1600,scrollbars=yes,status=yes'); return false;"" >" + linkText.Text + "</a></p><p>"
                 End If
 
                 output_html = output_html + ref
