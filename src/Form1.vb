@@ -92,6 +92,7 @@ Public Class Form1
                 rss.Read()
                 rss.Read()
             End While
+            rss.Close()
             counter.Text = "共" + ListBox1.Items.Count.ToString + "项"
         End If
     End Sub
