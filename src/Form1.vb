@@ -15,41 +15,41 @@ Public Class Form1
     Private Sub Btn_Make_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Make.Click
         output_html = ""
         '开始替换图片地址，按照设置，用一组缩略图的参数替换生成的另一组缩略图和源图的参数
-        Dim dst As String = ComboBox_i.Text
+        Dim src_size As String = ComboBox_i.Text
         ' Size codes carry an "s" prefix, e.g. "144" becomes "s144".
-        dst = "s" + dst
+        src_size = "s" + src_size
         Dim ss As String = ComboBox_s.Text
         ss = "s" + ss
         Dim sb As String = ComboBox_b.Text
         sb = "s" + sb
 
-        Dim drep As String
-        For Each drep In ListBox1.Items
+        Dim pic_url As String
+        For Each pic_url In ListBox1.Items
 
-            If (drep.Contains("(RSS)-")) Then
+            If (pic_url.Contains("(RSS)-")) Then
                 ' Strips the 6-character "(RSS)-" prefix added when reading the feed.
-                drep = drep.Remove(0, 6)
+                pic_url = pic_url.Remove(0, 6)
                 '用RSS读取的图片，图片地址需要手动修正
-                If (drep.Replace("s72", sb) = drep) Then
-                    MsgBox("出现错误，没有调整生成的图片大小！" + vbLf + "图片：" + drep + vbLf + "请核对给定的图片链接的图片大小是否与你选的源大小相符。")
+                If (pic_url.Replace("s72", sb) = pic_url) Then
+                    MsgBox("出现错误，没有调整生成的图片大小！" + vbLf + "图片：" + pic_url + vbLf + "请核对给定的图片链接的图片大小是否与你选的源大小相符。")
                 End If
-                Dim ref As String = "<a href='" + drep.Replace("s72", sb) + "'" + TextBox_a_agv.Text + "><img src='" + drep.Replace("s72", ss) + "'" + TextBox_img_agv.Text + " /></a>"
+                Dim ref As String = "<a href='" + pic_url.Replace("s72", sb) + "'" + TextBox_a_agv.Text + "><img src='" + pic_url.Replace("s72", ss) + "'" + TextBox_img_agv.Text + " /></a>"
 
                 If CheckBox_to1600.Checked Then
                     ' Removing "/s72" drops the size segment from the link.
-                    ref = ref + "<br /><a href='#' onclick=""window.open('" + drep.Replace("/s72", "") + "','','height=1000,width=1600,scrollbars=yes,status=yes'); return false;"" >" + linkText.Text + "</a></p><p>"
+                    ref = ref + "<br /><a href='#' onclick=""window.open('" + pic_url.Replace("/s72", "") + "','','height=1000,width=1600,scrollbars=yes,status=yes'); return false;"" >" + linkText.Text + "</a></p><p>"
                 End If
 
                 output_html = output_html + ref
             Else
                 '通过URL添加的图片，修正图片地址
-                If (drep.Replace(dst, sb) = drep) Then
-                    MsgBox("出现错误，没有调整生成的图片大小！" + vbLf + "图片：" + drep + vbLf + "请核对给定的图片链接的图片大小是否与你选的源大小相符。")
+                If (pic_url.Replace(src_size, sb) = pic_url) Then
+                    MsgBox("出现错误，没有调整生成的图片大小！" + vbLf + "图片：" + pic_url + vbLf + "请核对给定的图片链接的图片大小是否与你选的源大小相符。")
                 End If
-                Dim ref As String = "<a href='" + drep.Replace(dst, sb) + "'" + TextBox_a_agv.Text + "><img src='" + drep.Replace(dst, ss) + "'" + TextBox_img_agv.Text + " /></a>"
+                Dim ref As String = "<a href='" + pic_url.Replace(src_size, sb) + "'" + TextBox_a_agv.Text + "><img src='" + pic_url.Replace(src_size, ss) + "'" + TextBox_img_agv.Text + " /></a>"
 
                 If CheckBox_to1600.Checked Then
-                    ref = ref + "<br /><a href='#' onclick=""window.open('" + drep.Replace("/" + dst, "") + "','','height=1000,width=1600,scrollbars=yes,status=yes'); return false;"" >" + linkText.Text + "</a></p><p>"
+                    ref = ref + "<br /><a href='#' onclick=""window.open('" + pic_url.Replace("/" + src_size, "") + "','','height=1000,width=1600,scrollbars=yes,status=yes'); return false;"" >" + linkText.Text + "</a></p><p>"
                 End If
 
                 output_html = output_html + ref
